@@ -9,10 +9,12 @@ Public Class VariableTests
 
     <Fact>
     Public Sub CANTextToCodeAndBack()
-        For Each setting In {"250 Khz", "500 Khz", "1 Mhz"}
-            Assert.Equal(setting, DPCANbaudrate(CANbaudrate(setting)))
-        Next
+        Assert.Equal(0, CANbaudrate("250 Khz"))
+        Assert.Equal(1, CANbaudrate("500 Khz"))
         Assert.Equal(2, CANbaudrate("1 Mhz"))
+        Assert.Equal("250 Khz", DPCANbaudrate(0))
+        Assert.Equal("500 Khz", DPCANbaudrate(1))
+        Assert.Equal("1 Mhz", DPCANbaudrate(2))
     End Sub
 
     <Fact>
